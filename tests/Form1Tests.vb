@@ -27,6 +27,11 @@ Public Class Form1Tests
         Form.Combo3.SelectedIndex = birth.Day - 1
     End Sub
 
+    ' The date label and the three cycle labels, which analysis writes and clear restores.
+    Private Function LabelTexts() As String
+        Return Form.Label2.Text & Form.Label3.Text & Form.Label5.Text & Form.Label7.Text
+    End Function
+
     Private Function DaysLived(ByVal birth As Date) As Integer
         Return (Date.Today - birth).Days
     End Function
@@ -113,7 +118,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub AnalysisOfAnIncompleteDateAsksForTheWholeDate()
-        Dim start As String = Form.Label2.Text & Form.Label3.Text & Form.Label5.Text & Form.Label7.Text
+        Dim start As String = LabelTexts()
         Form.Combo1.Focus()
         Form.Combo1.SelectedIndex = 0
         Dim asked As String = Nothing
@@ -127,12 +132,12 @@ Public Class Form1Tests
             Form.Button1.PerformClick()
         End Using
         Assert.Equal("错误提示", asked)
-        Assert.Equal(start, Form.Label2.Text & Form.Label3.Text & Form.Label5.Text & Form.Label7.Text)
+        Assert.Equal(start, LabelTexts())
     End Sub
 
     <Fact>
     Public Sub ClearRestoresTheStartUpState()
-        Dim start As String = Form.Label2.Text & Form.Label3.Text & Form.Label5.Text & Form.Label7.Text
+        Dim start As String = LabelTexts()
         PickDate(New Date(1990, 5, 20))
         Form.Button1.PerformClick()
         Form.Button2.PerformClick()
@@ -141,7 +146,7 @@ Public Class Form1Tests
         Assert.Equal("选择日期", Form.Combo3.Text)
         Assert.False(Form.Combo2.Enabled)
         Assert.False(Form.Combo3.Enabled)
-        Assert.Equal(start, Form.Label2.Text & Form.Label3.Text & Form.Label5.Text & Form.Label7.Text)
+        Assert.Equal(start, LabelTexts())
     End Sub
 
     <Fact>
