@@ -15,7 +15,7 @@ Public Class Form1
         Combo2.SelectedIndex = -1
         Combo3.SelectedIndex = -1
         Combo2.Text = "选择月份"
-        Combo2.Enabled = False
+        Combo2.Enabled = Combo1.SelectedIndex <> -1
         Combo3.Text = "选择日期"
         Combo3.Enabled = False
     End Sub
@@ -31,7 +31,7 @@ Public Class Form1
     Private Sub Combo2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Combo2.GotFocus
         Combo3.SelectedIndex = -1
         Combo3.Text = "选择日期"
-        Combo3.Enabled = False
+        Combo3.Enabled = Combo2.SelectedIndex <> -1
     End Sub
 
     '月份选定后需要重新初始化可选择的日期，因为有的月份是31天，有的月份是30天,2月份则略微有些麻烦,而4年一闰是需要考虑的(为简单计，设置不考虑整百年为非闰年)

@@ -75,13 +75,14 @@ Public Class Form1Tests
         Form.Combo2.Focus()
         Assert.Equal(4, Form.Combo2.SelectedIndex)
         Assert.Equal(-1, Form.Combo3.SelectedIndex)
-        Assert.False(Form.Combo3.Enabled)
+        ' The kept month still lets a day be picked, and the kept year a month.
+        Assert.True(Form.Combo3.Enabled)
         Form.Combo1.Focus()
         Assert.Equal(-1, Form.Combo2.SelectedIndex)
         Assert.Equal(-1, Form.Combo3.SelectedIndex)
         Assert.Equal("选择月份", Form.Combo2.Text)
         Assert.Equal("选择日期", Form.Combo3.Text)
-        Assert.False(Form.Combo2.Enabled)
+        Assert.True(Form.Combo2.Enabled)
         Assert.False(Form.Combo3.Enabled)
     End Sub
 
