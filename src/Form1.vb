@@ -183,8 +183,8 @@ Public Class Form1
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         '录入信息后，开始分析
-        Dim YYYY, MM, DD, WWW As Integer
-        Dim TT As Date
+        Dim YYYY, MM, DD, daysLived As Integer
+        Dim birthDate As Date
         Dim P1, X1, X2 As String
         '计算用户已生过多少天（用于计算所处的周期需要用到)
         YYYY = 2009 - Combo1.SelectedIndex
@@ -201,82 +201,82 @@ Public Class Form1
         Else
             ' The date is parsed from the shown item texts, so the 年/月/日 suffixes on the items are
             ' part of the input format, e.g. "1990年" & "5月" & "20日" gives "1990年5月20日".
-            TT = CDate(Combo1.Text & Combo2.Text & Combo3.Text)
+            birthDate = CDate(Combo1.Text & Combo2.Text & Combo3.Text)
             ' DateDiff with "d" counts day boundaries crossed, so the time of day has no effect;
             ' born 1990-05-20 and checked on 1990-05-22 gives 2.
-            WWW = DateDiff("d", TT, Date.Now) '计算天数
+            daysLived = DateDiff("d", birthDate, Date.Now) '计算天数
             '出生日期综合信息
-            Label2.Text = "zalralin：Hi，您好！您的生日为：" & YYYY & "年" & MM & "月" & DD & "日 您已经出生了：" & WWW & "天"
+            Label2.Text = "zalralin：Hi，您好！您的生日为：" & YYYY & "年" & MM & "月" & DD & "日 您已经出生了：" & daysLived & "天"
             '开始分析各类节律情况
             '体力--------------------------------------------------------
-            If WWW Mod 23 >= 0 And WWW Mod 23 < 1.4375 Then
+            If daysLived Mod 23 >= 0 And daysLived Mod 23 < 1.4375 Then
                 X1 = "良好    变化趋势分析：不断提高中"
-            ElseIf WWW Mod 23 > 1.4375 And WWW Mod 23 < 4.3125 Then
+            ElseIf daysLived Mod 23 > 1.4375 And daysLived Mod 23 < 4.3125 Then
                 X1 = "优良    变化趋势分析：不断提高中"
-            ElseIf WWW Mod 23 > 4.3125 And WWW Mod 23 < 7.1875 Then
+            ElseIf daysLived Mod 23 > 4.3125 And daysLived Mod 23 < 7.1875 Then
                 X1 = "充沛    变化趋势分析：不久将下滑"
-            ElseIf WWW Mod 23 > 7.1875 And WWW Mod 23 < 10.0625 Then
+            ElseIf daysLived Mod 23 > 7.1875 And daysLived Mod 23 < 10.0625 Then
                 X1 = "优良    变化趋势分析：不断下滑中"
-            ElseIf WWW Mod 23 > 10.0625 And WWW Mod 23 < 12.9375 Then
+            ElseIf daysLived Mod 23 > 10.0625 And daysLived Mod 23 < 12.9375 Then
                 X1 = "良好    变化趋势分析：不断下滑中"
-            ElseIf WWW Mod 23 > 12.9375 And WWW Mod 23 < 15.8125 Then
+            ElseIf daysLived Mod 23 > 12.9375 And daysLived Mod 23 < 15.8125 Then
                 X1 = "欠佳    变化趋势分析：不断下滑中"
-            ElseIf WWW Mod 23 > 15.8125 And WWW Mod 23 < 18.6875 Then
+            ElseIf daysLived Mod 23 > 15.8125 And daysLived Mod 23 < 18.6875 Then
                 X1 = "虚弱    变化趋势分析：不久将提高"
-            ElseIf WWW Mod 23 > 18.6875 And WWW Mod 23 < 21.5625 Then
+            ElseIf daysLived Mod 23 > 18.6875 And daysLived Mod 23 < 21.5625 Then
                 X1 = "欠佳    变化趋势分析：不断提高中"
-            ElseIf WWW Mod 23 > 21.5625 And WWW Mod 23 <= 23 Then
+            ElseIf daysLived Mod 23 > 21.5625 And daysLived Mod 23 <= 23 Then
                 X1 = "良好    变化趋势分析：不断提高中"
             End If
             ' The cycle number starts at 1: 10000 / 23 = 434.78, plus 1 is 435.78, and Int gives
             ' 435.
-            Label3.Text = "您当前正处于第 " & Int(WWW / 23 + 1) & " 个体力周期中（每 23 天为一个体力周期）" & vbCrLf & vbCrLf & "您今天的体力状况评价等级为：" & X1
+            Label3.Text = "您当前正处于第 " & Int(daysLived / 23 + 1) & " 个体力周期中（每 23 天为一个体力周期）" & vbCrLf & vbCrLf & "您今天的体力状况评价等级为：" & X1
 
             '情绪--------------------------------------------------------
-            If WWW Mod 28 >= 0 And WWW Mod 28 < 1.75 Then
+            If daysLived Mod 28 >= 0 And daysLived Mod 28 < 1.75 Then
                 X2 = "良好    变化趋势分析：不断提高中"
-            ElseIf WWW Mod 28 > 1.75 And WWW Mod 28 < 5.25 Then
+            ElseIf daysLived Mod 28 > 1.75 And daysLived Mod 28 < 5.25 Then
                 X2 = "优良    变化趋势分析：不断提高中"
-            ElseIf WWW Mod 28 > 5.25 And WWW Mod 28 < 8.75 Then
+            ElseIf daysLived Mod 28 > 5.25 And daysLived Mod 28 < 8.75 Then
                 X2 = "高涨    变化趋势分析：不久将下滑"
-            ElseIf WWW Mod 28 > 8.75 And WWW Mod 28 < 12.25 Then
+            ElseIf daysLived Mod 28 > 8.75 And daysLived Mod 28 < 12.25 Then
                 X2 = "优良    变化趋势分析：不断下滑中"
-            ElseIf WWW Mod 28 > 12.25 And WWW Mod 28 < 15.75 Then
+            ElseIf daysLived Mod 28 > 12.25 And daysLived Mod 28 < 15.75 Then
                 X2 = "良好    变化趋势分析：不断下滑中"
-            ElseIf WWW Mod 28 > 15.75 And WWW Mod 28 < 19.25 Then
+            ElseIf daysLived Mod 28 > 15.75 And daysLived Mod 28 < 19.25 Then
                 X2 = "欠佳    变化趋势分析：不断下滑中"
-            ElseIf WWW Mod 28 > 19.25 And WWW Mod 28 < 22.75 Then
+            ElseIf daysLived Mod 28 > 19.25 And daysLived Mod 28 < 22.75 Then
                 X2 = "低沉    变化趋势分析：不久将提高"
-            ElseIf WWW Mod 28 > 22.75 And WWW Mod 28 < 26.25 Then
+            ElseIf daysLived Mod 28 > 22.75 And daysLived Mod 28 < 26.25 Then
                 X2 = "欠佳    变化趋势分析：不断提高中"
-            ElseIf WWW Mod 28 > 26.25 And WWW Mod 28 <= 28 Then
+            ElseIf daysLived Mod 28 > 26.25 And daysLived Mod 28 <= 28 Then
                 X2 = "良好    变化趋势分析：不断提高中"
             End If
 
-            Label5.Text = "您当前正处于第 " & Int(WWW / 28 + 1) & " 个情绪周期中（每 28 天为一个情绪周期）" & vbCrLf & vbCrLf & "您今天的情绪状况评价等级为：" & X2
+            Label5.Text = "您当前正处于第 " & Int(daysLived / 28 + 1) & " 个情绪周期中（每 28 天为一个情绪周期）" & vbCrLf & vbCrLf & "您今天的情绪状况评价等级为：" & X2
 
             '智力--------------------------------------------------------
-            If WWW Mod 33 >= 0 And WWW Mod 33 < 2.0625 Then
+            If daysLived Mod 33 >= 0 And daysLived Mod 33 < 2.0625 Then
                 P1 = "良好    变化趋势分析：不断提高中"
-            ElseIf WWW Mod 33 > 2.0625 And WWW Mod 33 < 6.1875 Then
+            ElseIf daysLived Mod 33 > 2.0625 And daysLived Mod 33 < 6.1875 Then
                 P1 = "优良    变化趋势分析：不断提高中"
-            ElseIf WWW Mod 33 > 6.1875 And WWW Mod 33 < 10.3125 Then
+            ElseIf daysLived Mod 33 > 6.1875 And daysLived Mod 33 < 10.3125 Then
                 P1 = "聪慧    变化趋势分析：不久将下滑"
-            ElseIf WWW Mod 33 > 10.3125 And WWW Mod 33 < 14.4375 Then
+            ElseIf daysLived Mod 33 > 10.3125 And daysLived Mod 33 < 14.4375 Then
                 P1 = "聪慧    变化趋势分析：不断下滑中"
-            ElseIf WWW Mod 33 > 14.4375 And WWW Mod 33 < 18.5625 Then
+            ElseIf daysLived Mod 33 > 14.4375 And daysLived Mod 33 < 18.5625 Then
                 P1 = "良好    变化趋势分析：不断下滑中"
-            ElseIf WWW Mod 33 > 18.5625 And WWW Mod 33 < 22.6875 Then
+            ElseIf daysLived Mod 33 > 18.5625 And daysLived Mod 33 < 22.6875 Then
                 P1 = "欠佳    变化趋势分析：不断下滑中"
-            ElseIf WWW Mod 33 > 22.6875 And WWW Mod 33 < 26.8125 Then
+            ElseIf daysLived Mod 33 > 22.6875 And daysLived Mod 33 < 26.8125 Then
                 P1 = "迟钝    变化趋势分析：不久将提高"
-            ElseIf WWW Mod 33 > 26.8125 And WWW Mod 33 < 30.9375 Then
+            ElseIf daysLived Mod 33 > 26.8125 And daysLived Mod 33 < 30.9375 Then
                 P1 = "欠佳    变化趋势分析：不断提高中"
-            ElseIf WWW Mod 33 > 30.9375 And WWW Mod 33 <= 33 Then
+            ElseIf daysLived Mod 33 > 30.9375 And daysLived Mod 33 <= 33 Then
                 P1 = "良好    变化趋势分析：不断提高中"
             End If
 
-            Label7.Text = "您当前正处于第 " & Int(WWW / 33 + 1) & " 个智力周期中（每 33 天为一个智力周期）" & vbCrLf & vbCrLf & "您今天的智力状况评价等级为：" & P1
+            Label7.Text = "您当前正处于第 " & Int(daysLived / 33 + 1) & " 个智力周期中（每 33 天为一个智力周期）" & vbCrLf & vbCrLf & "您今天的智力状况评价等级为：" & P1
 
         End If
     End Sub
