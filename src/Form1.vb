@@ -185,16 +185,16 @@ Public Class Form1
         '录入信息后，开始分析
         Dim YYYY, MM, DD, daysLived As Integer
         Dim birthDate As Date
-        Dim P1, X1, X2 As String
+        Dim intellectualLevel, physicalLevel, emotionalLevel As String
         '计算用户已生过多少天（用于计算所处的周期需要用到)
         YYYY = 2009 - Combo1.SelectedIndex
         MM = Combo2.SelectedIndex + 1
         DD = Combo3.SelectedIndex + 1
         ' Every whole-number remainder falls into one band below, so these starting values are
         ' always replaced before display.
-        P1 = 0
-        X2 = 0
-        X1 = 0
+        intellectualLevel = 0
+        emotionalLevel = 0
+        physicalLevel = 0
         If Combo1.SelectedIndex = -1 Or Combo2.SelectedIndex = -1 Or Combo3.SelectedIndex = -1 Then
             MsgBox("请将您的阳历出生日期选择完整！", MsgBoxStyle.Exclamation, "错误提示")
 
@@ -210,73 +210,73 @@ Public Class Form1
             '开始分析各类节律情况
             '体力--------------------------------------------------------
             If daysLived Mod 23 >= 0 And daysLived Mod 23 < 1.4375 Then
-                X1 = "良好    变化趋势分析：不断提高中"
+                physicalLevel = "良好    变化趋势分析：不断提高中"
             ElseIf daysLived Mod 23 > 1.4375 And daysLived Mod 23 < 4.3125 Then
-                X1 = "优良    变化趋势分析：不断提高中"
+                physicalLevel = "优良    变化趋势分析：不断提高中"
             ElseIf daysLived Mod 23 > 4.3125 And daysLived Mod 23 < 7.1875 Then
-                X1 = "充沛    变化趋势分析：不久将下滑"
+                physicalLevel = "充沛    变化趋势分析：不久将下滑"
             ElseIf daysLived Mod 23 > 7.1875 And daysLived Mod 23 < 10.0625 Then
-                X1 = "优良    变化趋势分析：不断下滑中"
+                physicalLevel = "优良    变化趋势分析：不断下滑中"
             ElseIf daysLived Mod 23 > 10.0625 And daysLived Mod 23 < 12.9375 Then
-                X1 = "良好    变化趋势分析：不断下滑中"
+                physicalLevel = "良好    变化趋势分析：不断下滑中"
             ElseIf daysLived Mod 23 > 12.9375 And daysLived Mod 23 < 15.8125 Then
-                X1 = "欠佳    变化趋势分析：不断下滑中"
+                physicalLevel = "欠佳    变化趋势分析：不断下滑中"
             ElseIf daysLived Mod 23 > 15.8125 And daysLived Mod 23 < 18.6875 Then
-                X1 = "虚弱    变化趋势分析：不久将提高"
+                physicalLevel = "虚弱    变化趋势分析：不久将提高"
             ElseIf daysLived Mod 23 > 18.6875 And daysLived Mod 23 < 21.5625 Then
-                X1 = "欠佳    变化趋势分析：不断提高中"
+                physicalLevel = "欠佳    变化趋势分析：不断提高中"
             ElseIf daysLived Mod 23 > 21.5625 And daysLived Mod 23 <= 23 Then
-                X1 = "良好    变化趋势分析：不断提高中"
+                physicalLevel = "良好    变化趋势分析：不断提高中"
             End If
             ' The cycle number starts at 1: 10000 / 23 = 434.78, plus 1 is 435.78, and Int gives
             ' 435.
-            Label3.Text = "您当前正处于第 " & Int(daysLived / 23 + 1) & " 个体力周期中（每 23 天为一个体力周期）" & vbCrLf & vbCrLf & "您今天的体力状况评价等级为：" & X1
+            Label3.Text = "您当前正处于第 " & Int(daysLived / 23 + 1) & " 个体力周期中（每 23 天为一个体力周期）" & vbCrLf & vbCrLf & "您今天的体力状况评价等级为：" & physicalLevel
 
             '情绪--------------------------------------------------------
             If daysLived Mod 28 >= 0 And daysLived Mod 28 < 1.75 Then
-                X2 = "良好    变化趋势分析：不断提高中"
+                emotionalLevel = "良好    变化趋势分析：不断提高中"
             ElseIf daysLived Mod 28 > 1.75 And daysLived Mod 28 < 5.25 Then
-                X2 = "优良    变化趋势分析：不断提高中"
+                emotionalLevel = "优良    变化趋势分析：不断提高中"
             ElseIf daysLived Mod 28 > 5.25 And daysLived Mod 28 < 8.75 Then
-                X2 = "高涨    变化趋势分析：不久将下滑"
+                emotionalLevel = "高涨    变化趋势分析：不久将下滑"
             ElseIf daysLived Mod 28 > 8.75 And daysLived Mod 28 < 12.25 Then
-                X2 = "优良    变化趋势分析：不断下滑中"
+                emotionalLevel = "优良    变化趋势分析：不断下滑中"
             ElseIf daysLived Mod 28 > 12.25 And daysLived Mod 28 < 15.75 Then
-                X2 = "良好    变化趋势分析：不断下滑中"
+                emotionalLevel = "良好    变化趋势分析：不断下滑中"
             ElseIf daysLived Mod 28 > 15.75 And daysLived Mod 28 < 19.25 Then
-                X2 = "欠佳    变化趋势分析：不断下滑中"
+                emotionalLevel = "欠佳    变化趋势分析：不断下滑中"
             ElseIf daysLived Mod 28 > 19.25 And daysLived Mod 28 < 22.75 Then
-                X2 = "低沉    变化趋势分析：不久将提高"
+                emotionalLevel = "低沉    变化趋势分析：不久将提高"
             ElseIf daysLived Mod 28 > 22.75 And daysLived Mod 28 < 26.25 Then
-                X2 = "欠佳    变化趋势分析：不断提高中"
+                emotionalLevel = "欠佳    变化趋势分析：不断提高中"
             ElseIf daysLived Mod 28 > 26.25 And daysLived Mod 28 <= 28 Then
-                X2 = "良好    变化趋势分析：不断提高中"
+                emotionalLevel = "良好    变化趋势分析：不断提高中"
             End If
 
-            Label5.Text = "您当前正处于第 " & Int(daysLived / 28 + 1) & " 个情绪周期中（每 28 天为一个情绪周期）" & vbCrLf & vbCrLf & "您今天的情绪状况评价等级为：" & X2
+            Label5.Text = "您当前正处于第 " & Int(daysLived / 28 + 1) & " 个情绪周期中（每 28 天为一个情绪周期）" & vbCrLf & vbCrLf & "您今天的情绪状况评价等级为：" & emotionalLevel
 
             '智力--------------------------------------------------------
             If daysLived Mod 33 >= 0 And daysLived Mod 33 < 2.0625 Then
-                P1 = "良好    变化趋势分析：不断提高中"
+                intellectualLevel = "良好    变化趋势分析：不断提高中"
             ElseIf daysLived Mod 33 > 2.0625 And daysLived Mod 33 < 6.1875 Then
-                P1 = "优良    变化趋势分析：不断提高中"
+                intellectualLevel = "优良    变化趋势分析：不断提高中"
             ElseIf daysLived Mod 33 > 6.1875 And daysLived Mod 33 < 10.3125 Then
-                P1 = "聪慧    变化趋势分析：不久将下滑"
+                intellectualLevel = "聪慧    变化趋势分析：不久将下滑"
             ElseIf daysLived Mod 33 > 10.3125 And daysLived Mod 33 < 14.4375 Then
-                P1 = "聪慧    变化趋势分析：不断下滑中"
+                intellectualLevel = "聪慧    变化趋势分析：不断下滑中"
             ElseIf daysLived Mod 33 > 14.4375 And daysLived Mod 33 < 18.5625 Then
-                P1 = "良好    变化趋势分析：不断下滑中"
+                intellectualLevel = "良好    变化趋势分析：不断下滑中"
             ElseIf daysLived Mod 33 > 18.5625 And daysLived Mod 33 < 22.6875 Then
-                P1 = "欠佳    变化趋势分析：不断下滑中"
+                intellectualLevel = "欠佳    变化趋势分析：不断下滑中"
             ElseIf daysLived Mod 33 > 22.6875 And daysLived Mod 33 < 26.8125 Then
-                P1 = "迟钝    变化趋势分析：不久将提高"
+                intellectualLevel = "迟钝    变化趋势分析：不久将提高"
             ElseIf daysLived Mod 33 > 26.8125 And daysLived Mod 33 < 30.9375 Then
-                P1 = "欠佳    变化趋势分析：不断提高中"
+                intellectualLevel = "欠佳    变化趋势分析：不断提高中"
             ElseIf daysLived Mod 33 > 30.9375 And daysLived Mod 33 <= 33 Then
-                P1 = "良好    变化趋势分析：不断提高中"
+                intellectualLevel = "良好    变化趋势分析：不断提高中"
             End If
 
-            Label7.Text = "您当前正处于第 " & Int(daysLived / 33 + 1) & " 个智力周期中（每 33 天为一个智力周期）" & vbCrLf & vbCrLf & "您今天的智力状况评价等级为：" & P1
+            Label7.Text = "您当前正处于第 " & Int(daysLived / 33 + 1) & " 个智力周期中（每 33 天为一个智力周期）" & vbCrLf & vbCrLf & "您今天的智力状况评价等级为：" & intellectualLevel
 
         End If
     End Sub
